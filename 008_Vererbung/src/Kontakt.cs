@@ -1,17 +1,18 @@
 namespace Vererbung
 {
     /// <summary>
-    /// Plain public fields, no constructor; strings start null until assigned.
+    /// Public auto-properties, no constructor; ID starts at 0 and strings start null until assigned.
     /// </summary>
-    class Kontakt
+    public class Kontakt
     {
-        public string Nachname;
-        public string Vorname;
+        public int ID { get; set; }
+        public string Nachname { get; set; }
+        public string Vorname { get; set; }
         /// <summary>
         /// Postal code kept as string, so leading zeros survive.
         /// </summary>
-        public string Plz;
-        public string Ort;
+        public string Plz { get; set; }
+        public string Ort { get; set; }
 
     }
 }
