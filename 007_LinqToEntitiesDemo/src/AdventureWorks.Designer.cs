@@ -1,13 +1,148 @@
 using System;
 using System.ComponentModel;
 using System.Data.EntityClient;
+using System.Data.Metadata.Edm;
 using System.Data.Objects;
 using System.Data.Objects.DataClasses;
 using System.Xml.Serialization;
 using System.Runtime.Serialization;
 
+[assembly: EdmSchema()]
+[assembly: EdmRelationship("AdventureWorksModel", "FK_ProductVendor_Product_ProductID", "Product", RelationshipMultiplicity.One, typeof(LinqToEntitiesDemo.Product), "ProductVendor", RelationshipMultiplicity.Many, typeof(LinqToEntitiesDemo.ProductVendor))]
+[assembly: EdmRelationship("AdventureWorksModel", "FK_ProductVendor_Vendor_VendorID", "Vendor", RelationshipMultiplicity.One, typeof(LinqToEntitiesDemo.Vendor), "ProductVendor", RelationshipMultiplicity.Many, typeof(LinqToEntitiesDemo.ProductVendor))]
+[assembly: EdmRelationship("AdventureWorksModel", "FK_VendorAddress_Address_AddressID", "Address", RelationshipMultiplicity.One, typeof(LinqToEntitiesDemo.Address), "VendorAddress", RelationshipMultiplicity.Many, typeof(LinqToEntitiesDemo.VendorAddress))]
+[assembly: EdmRelationship("AdventureWorksModel", "FK_VendorAddress_Vendor_VendorID", "Vendor", RelationshipMultiplicity.One, typeof(LinqToEntitiesDemo.Vendor), "VendorAddress", RelationshipMultiplicity.Many, typeof(LinqToEntitiesDemo.VendorAddress))]
+
 namespace LinqToEntitiesDemo
 {
+    /// <summary>
+    /// The model's container: its metadata are AdventureWorks.csdl, .ssdl and .msl, embedded in
+    /// the assembly, and the connection string of that name comes from App.config.
+    /// </summary>
+    public partial class AdventureWorksEntities : ObjectContext
+    {
+        public AdventureWorksEntities()
+            : base("name=AdventureWorksEntities", "AdventureWorksEntities")
+        {
+        }
+
+        public ObjectSet<VendorAddress> VendorAddress
+        {
+            get
+            {
+                if ((_VendorAddress == null))
+                {
+                    _VendorAddress = base.CreateObjectSet<VendorAddress>("VendorAddress");
+                }
+                return _VendorAddress;
+            }
+        }
+        private ObjectSet<VendorAddress> _VendorAddress;
+    }
+
+    [EdmEntityType(NamespaceName="AdventureWorksModel", Name="Address")]
+    [Serializable()]
+    [DataContract(IsReference=true)]
+    public class Address : EntityObject
+    {
+        private int _AddressID;
+        private string _AddressLine1;
+        private string _City;
+        private string _PostalCode;
+
+        #region Primitive Properties
+
+        [EdmScalarProperty(EntityKeyProperty = true, IsNullable = false)]
+        [DataMember()]
+        public int AddressID
+        {
+            get
+            {
+                return _AddressID;
+            }
+            set
+            {
+                ReportPropertyChanging("AddressID");
+                _AddressID = StructuralObject.SetValidValue(value);
+                ReportPropertyChanged("AddressID");
+            }
+        }
+
+        [EdmScalarProperty(EntityKeyProperty = false, IsNullable = false)]
+        [DataMember()]
+        public string AddressLine1
+        {
+            get
+            {
+                return _AddressLine1;
+            }
+            set
+            {
+                ReportPropertyChanging("AddressLine1");
+                _AddressLine1 = StructuralObject.SetValidValue(value, false);
+                ReportPropertyChanged("AddressLine1");
+            }
+        }
+
+        [EdmScalarProperty(EntityKeyProperty = false, IsNullable = false)]
+        [DataMember()]
+        public string City
+        {
+            get
+            {
+                return _City;
+            }
+            set
+            {
+                ReportPropertyChanging("City");
+                _City = StructuralObject.SetValidValue(value, false);
+                ReportPropertyChanged("City");
+            }
+        }
+
+        [EdmScalarProperty(EntityKeyProperty = false, IsNullable = false)]
+        [DataMember()]
+        public string PostalCode
+        {
+            get
+            {
+                return _PostalCode;
+            }
+            set
+            {
+                ReportPropertyChanging("PostalCode");
+                _PostalCode = StructuralObject.SetValidValue(value, false);
+                ReportPropertyChanged("PostalCode");
+            }
+        }
+
+        #endregion
+    }
+
+    [EdmEntityType(NamespaceName="AdventureWorksModel", Name="Product")]
+    [Serializable()]
+    [DataContract(IsReference=true)]
+    public class Product : EntityObject
+    {
+        private int _ProductID;
+
+        [EdmScalarProperty(EntityKeyProperty = true, IsNullable = false)]
+        [DataMember()]
+        public int ProductID
+        {
+            get
+            {
+                return _ProductID;
+            }
+            set
+            {
+                ReportPropertyChanging("ProductID");
+                _ProductID = StructuralObject.SetValidValue(value);
+                ReportPropertyChanged("ProductID");
+            }
+        }
+    }
+
     [EdmEntityType(NamespaceName="AdventureWorksModel", Name="ProductVendor")]
     [Serializable()]
     [DataContract(IsReference=true)]
