@@ -4,8 +4,8 @@ Imports System.IO
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' Runs a demo as its user does: a sub called with the console captured, or the program's exe
-''' started under mono; the answers given stand on its input.
+''' Runs a demo as its user does, with the given answers on its input: a sub called with the
+''' console captured, or the program's exe started under mono.
 ''' </summary>
 Module Konsole
 
