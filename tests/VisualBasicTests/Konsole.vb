@@ -24,6 +24,10 @@ Module Konsole
         Return mitschrift.ToString()
     End Function
 
+    Function Zeilen(text As String) As String()
+        Return text.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
+    End Function
+
     Function ProgrammAusgabe(exe As String, Optional eingabe As String = "") As String
         Dim start As New ProcessStartInfo("mono", Path.Combine(AppDomain.CurrentDomain.BaseDirectory, exe)) With {
             .UseShellExecute = False, .RedirectStandardInput = True, .RedirectStandardOutput = True}

@@ -26,26 +26,26 @@ Public Class LambdaLinqBasisTests
 
     <Fact>
     Sub ItemNumbererCountsFromOne()
-        Dim zeilen = Ausgabe(AddressOf ItemNumbererDemo).Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
-        Assert.Equal(10, zeilen.Length)
-        Assert.Equal("1: eins", zeilen(0))
-        Assert.Equal("10: zehn", zeilen(9))
+        Dim ausgabeZeilen = Zeilen(Ausgabe(AddressOf ItemNumbererDemo))
+        Assert.Equal(10, ausgabeZeilen.Length)
+        Assert.Equal("1: eins", ausgabeZeilen(0))
+        Assert.Equal("10: zehn", ausgabeZeilen(9))
         Assert.Empty(ItemNumberer(New String() {}, Function(element, nummer) nummer))
     End Sub
 
     <Fact>
     Sub OrderBySortsNamesAndContacts()
-        Dim zeilen = Ausgabe(Sub() Module1.OrderBy()).Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
-        Assert.Equal({"Agnes", "Armin", "Arnold", "Astrid", "Doris"}, zeilen.Take(5))
-        Assert.Equal("10: Bergmann, Lena-Gertrud, Ratingen", zeilen(14))
-        Assert.Equal("6: Winter, Doris, Demohausen", zeilen.Last())
+        Dim ausgabeZeilen = Zeilen(Ausgabe(Sub() Module1.OrderBy()))
+        Assert.Equal({"Agnes", "Armin", "Arnold", "Astrid", "Doris"}, ausgabeZeilen.Take(5))
+        Assert.Equal("10: Bergmann, Lena-Gertrud, Ratingen", ausgabeZeilen(14))
+        Assert.Equal("6: Winter, Doris, Demohausen", ausgabeZeilen.Last())
     End Sub
 
     <Fact>
     Sub OrderByPropertyNameSortsByThatProperty()
-        Dim zeilen = Ausgabe(Sub() Module1.OrderBy("Vorname")).Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
-        Assert.Equal("8: Wiesner, Agnes, Demohausen", zeilen.First())
-        Assert.Equal("2: Dammert, Reinhold, Lippstadt", zeilen.Last())
+        Dim ausgabeZeilen = Zeilen(Ausgabe(Sub() Module1.OrderBy("Vorname")))
+        Assert.Equal("8: Wiesner, Agnes, Demohausen", ausgabeZeilen.First())
+        Assert.Equal("2: Dammert, Reinhold, Lippstadt", ausgabeZeilen.Last())
     End Sub
 
     <Fact>
@@ -55,10 +55,10 @@ Public Class LambdaLinqBasisTests
 
     <Fact>
     Sub GroupByKeepsOrderOfFirstAppearance()
-        Dim zeilen = Ausgabe(AddressOf Module1.GroupBy).Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
-        Assert.Equal({"Demohausen", "---> Hollmann, Jochen", "---> Lindenhof, Konrad", "---> Winter, Doris", "---> Wiesner, Agnes", "Lippstadt"}, zeilen.Take(6))
+        Dim ausgabeZeilen = Zeilen(Ausgabe(AddressOf Module1.GroupBy))
+        Assert.Equal({"Demohausen", "---> Hollmann, Jochen", "---> Lindenhof, Konrad", "---> Winter, Doris", "---> Wiesner, Agnes", "Lippstadt"}, ausgabeZeilen.Take(6))
         Assert.Equal({"Demohausen (Anzahl: 4)", "Lippstadt (Anzahl: 4)", "Ratingen (Anzahl: 3)"},
-                     zeilen.Where(Function(zeile) zeile.Contains("Anzahl")))
+                     ausgabeZeilen.Where(Function(zeile) zeile.Contains("Anzahl")))
     End Sub
 
 End Class

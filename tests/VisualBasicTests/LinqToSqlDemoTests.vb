@@ -13,10 +13,6 @@ Public Class LinqToSqlDemoTests
         LinqToSqlDemo.My.MySettings.Default("AdventureWorksConnectionString") = Configuration.ConfigurationManager.ConnectionStrings("AdventureWorks").ConnectionString
     End Sub
 
-    Private Shared Function Zeilen(text As String) As String()
-        Return text.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
-    End Function
-
     Private Shared Function Abfragen(text As String) As Integer
         Return Zeilen(text).Count(Function(zeile) zeile.StartsWith("-- Context:"))
     End Function

@@ -2,9 +2,9 @@ Public Class Sql2008Tests
 
     <Fact>
     Sub ComposedQueriesFindTheAddressesOfTheCustomersNamedGeist()
-        Dim zeilen = ProgrammAusgabe("sql2008.exe", vbLf).Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
+        Dim ausgabeZeilen = Zeilen(ProgrammAusgabe("sql2008.exe", vbLf))
         Assert.Equal({"Bitte mit Return bestätigen", "Herr Geist wohnt in Düsseldorf/Germany", "Herr Geist wohnt in Köln/Germany"},
-                     zeilen.OrderBy(Function(zeile) zeile))
+                     ausgabeZeilen.OrderBy(Function(zeile) zeile))
     End Sub
 
 End Class
