@@ -17,11 +17,12 @@ Module zusammensetzenVonAbfragen
                     Where (Aggregate a In custAddr Into Any(a.AddressID = row.AddressID))
 
 
+        q.Log = Console.Out
+
         ' Only this call runs anything: the three deferred queries are sent as one SQL statement.
         Dim cust3 = cust2.ToList()
 
 
-        q.Log = Console.Out
 
         For Each row In cust3
             Console.WriteLine("Herr Geist wohnt in {0}/{1}", row.City, row.CountryRegion)

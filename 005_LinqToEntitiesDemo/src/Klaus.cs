@@ -9,11 +9,11 @@ namespace LinqToEntitiesDemo
         {
             this.disposedValue = false;
 
-            if (DateTime.Compare(DateAndTime.Now, LastDateForPreface) == 0)
+            if (DateTime.Compare(DateAndTime.Today, LastDateForPreface) == 0)
             {
                 this.UrgencyLevel = UrgencyLevels.MustHaveOtherwiseTypeSetterGonnaKillWritingEntity;
             }
-            else if (DateTime.Compare(DateAndTime.Now, LastDateForPreface) > 0)
+            else if (DateTime.Compare(DateAndTime.Today, LastDateForPreface) > 0)
             {
                 this.UrgencyLevel = UrgencyLevels.TypeSetterKillsWritingEntity;
             }

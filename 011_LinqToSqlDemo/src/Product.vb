@@ -361,7 +361,7 @@ Partial Public Class Product
             If (String.Equals(Me._Class, value) = false) Then
                 Me.SendPropertyChanging
                 Me._Class = value
-                Me.SendPropertyChanged("[Class]")
+                Me.SendPropertyChanged("Class")
             End If
         End Set
     End Property

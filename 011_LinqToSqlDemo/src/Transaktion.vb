@@ -54,11 +54,12 @@ Module Transaktion
             Console.ReadKey()
 
         Catch ex As Exception
-            ' Any failure, including no matching vendor, undoes the update, and the exception is
-            ' swallowed.
+            ' Any failure, including no matching vendor, undoes the update and is reported.
             db.Transaction.Rollback()
+            Console.WriteLine(ex.Message)
         Finally
             db.Transaction = Nothing
+            db.Dispose()
         End Try
 
     End Sub

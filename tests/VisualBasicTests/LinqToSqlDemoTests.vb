@@ -93,6 +93,15 @@ Public Class LinqToSqlDemoTests
     End Sub
 
     <Fact>
+    Sub ProductReportsAChangedClassUnderItsPropertyName()
+        Dim produkt As New Product()
+        Dim geändert As String = Nothing
+        AddHandler produkt.PropertyChanged, Sub(sender, e) geändert = e.PropertyName
+        produkt.Class = "H"
+        Assert.Equal("Class", geändert)
+    End Sub
+
+    <Fact>
     Sub TransaktionCommitsTheChangedCreditRating()
         CreditRating = 3
         Assert.Contains("Die Änderungen wurden gespeichert.", Ausgabe(AddressOf Transaktion.main))
