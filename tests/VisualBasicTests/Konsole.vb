@@ -28,6 +28,11 @@ Module Konsole
         Return text.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
     End Function
 
+    ''' <summary>How many queries a DataContext's Log shows: it ends each with a "-- Context:" line.</summary>
+    Function Abfragen(text As String) As Integer
+        Return Zeilen(text).Count(Function(zeile) zeile.StartsWith("-- Context:"))
+    End Function
+
     Function ProgrammAusgabe(exe As String, Optional eingabe As String = "") As String
         Dim start As New ProcessStartInfo("mono", Path.Combine(AppDomain.CurrentDomain.BaseDirectory, exe)) With {
             .UseShellExecute = False, .RedirectStandardInput = True, .RedirectStandardOutput = True}

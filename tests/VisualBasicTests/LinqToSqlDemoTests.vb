@@ -13,10 +13,6 @@ Public Class LinqToSqlDemoTests
         LinqToSqlDemo.My.MySettings.Default("AdventureWorksConnectionString") = Configuration.ConfigurationManager.ConnectionStrings("AdventureWorks").ConnectionString
     End Sub
 
-    Private Shared Function Abfragen(text As String) As Integer
-        Return Zeilen(text).Count(Function(zeile) zeile.StartsWith("-- Context:"))
-    End Function
-
     ''' <summary>The CreditRating of the vendor that ExecuteCommand and Transaktion change.</summary>
     Private Shared Property CreditRating As Byte
         Get
