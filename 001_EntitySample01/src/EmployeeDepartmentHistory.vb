@@ -38,7 +38,7 @@ Public Class EmployeeDepartmentHistory
     End Function
 
     ''' <summary>
-    ''' No Meatadata Documentation available.
+    ''' No Metadata Documentation available.
     ''' </summary>
     <EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False), _
      DataMemberAttribute()> _
@@ -58,7 +58,7 @@ Public Class EmployeeDepartmentHistory
     Private _EmployeeID As Integer
 
     ''' <summary>
-    ''' No Meatadata Documentation available.
+    ''' No Metadata Documentation available.
     ''' </summary>
     <EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False), _
      DataMemberAttribute()> _
@@ -77,7 +77,7 @@ Public Class EmployeeDepartmentHistory
     Private _DepartmentID As Short
 
     ''' <summary>
-    ''' No Meatadata Documentation available.
+    ''' No Metadata Documentation available.
     ''' </summary>
     <EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False), _
      DataMemberAttribute()> _
@@ -96,7 +96,7 @@ Public Class EmployeeDepartmentHistory
     Private _ShiftID As Byte
 
     ''' <summary>
-    ''' No Meatadata Documentation available.
+    ''' No Metadata Documentation available.
     ''' </summary>
     <EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False), _
      DataMemberAttribute()> _
@@ -115,7 +115,7 @@ Public Class EmployeeDepartmentHistory
     Private _StartDate As Date
 
     ''' <summary>
-    ''' No Meatadata Documentation available.
+    ''' No Metadata Documentation available.
     ''' </summary>
     <EdmScalarPropertyAttribute(), _
      DataMemberAttribute()> _
@@ -134,7 +134,7 @@ Public Class EmployeeDepartmentHistory
     Private _EndDate As Nullable(Of Date)
 
     ''' <summary>
-    ''' No Meatadata Documentation available.
+    ''' No Metadata Documentation available.
     ''' </summary>
     <EdmScalarPropertyAttribute(IsNullable:=False), _
      DataMemberAttribute()> _
@@ -151,7 +151,7 @@ Public Class EmployeeDepartmentHistory
     Private _ModifiedDate As Date
 
     ''' <summary>
-    ''' No Meatadata Documentation available.
+    ''' No Metadata Documentation available.
     ''' </summary>
     <XmlIgnoreAttribute(), _
      SoapIgnoreAttribute(), _
@@ -170,7 +170,7 @@ Public Class EmployeeDepartmentHistory
     End Property
 
     ''' <summary>
-    ''' No Meatadata Documentation available.
+    ''' No Metadata Documentation available.
     ''' </summary>
     <BrowsableAttribute(False), _
      DataMemberAttribute()> _
@@ -189,7 +189,7 @@ Public Class EmployeeDepartmentHistory
     End Property
 
     ''' <summary>
-    ''' No Meatadata Documentation available.
+    ''' No Metadata Documentation available.
     ''' </summary>
     <XmlIgnoreAttribute(), _
      SoapIgnoreAttribute(), _
@@ -207,7 +207,7 @@ Public Class EmployeeDepartmentHistory
     End Property
 
     ''' <summary>
-    ''' No Meatadata Documentation available.
+    ''' No Metadata Documentation available.
     ''' </summary>
     <BrowsableAttribute(False), _
      DataMemberAttribute()> _
@@ -224,7 +224,7 @@ Public Class EmployeeDepartmentHistory
     End Property
 
     ''' <summary>
-    ''' No Meatadata Documentation available.
+    ''' No Metadata Documentation available.
     ''' </summary>
     <XmlIgnoreAttribute(), _
      SoapIgnoreAttribute(), _
@@ -241,7 +241,7 @@ Public Class EmployeeDepartmentHistory
     End Property
 
     ''' <summary>
-    ''' No Meatadata Documentation available.
+    ''' No Metadata Documentation available.
     ''' </summary>
     <BrowsableAttribute(False), _
      DataMemberAttribute()> _

@@ -37,7 +37,7 @@ Public Class EmployeePayHistory
     End Function
 
     ''' <summary>
-    ''' No Meatadata Documentation available.
+    ''' No Metadata Documentation available.
     ''' </summary>
     <EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False), _
      DataMemberAttribute()> _
@@ -56,7 +56,7 @@ Public Class EmployeePayHistory
     Private _EmployeeID As Integer
 
     ''' <summary>
-    ''' No Meatadata Documentation available.
+    ''' No Metadata Documentation available.
     ''' </summary>
     <EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False), _
      DataMemberAttribute()> _
@@ -75,7 +75,7 @@ Public Class EmployeePayHistory
     Private _RateChangeDate As Date
 
     ''' <summary>
-    ''' No Meatadata Documentation available.
+    ''' No Metadata Documentation available.
     ''' </summary>
     <EdmScalarPropertyAttribute(IsNullable:=False), _
      DataMemberAttribute()> _
@@ -94,7 +94,7 @@ Public Class EmployeePayHistory
     Private _Rate As Decimal
 
     ''' <summary>
-    ''' No Meatadata Documentation available.
+    ''' No Metadata Documentation available.
     ''' </summary>
     <EdmScalarPropertyAttribute(IsNullable:=False), _
      DataMemberAttribute()> _
@@ -112,7 +112,7 @@ Public Class EmployeePayHistory
     Private _PayFrequency As Byte
 
     ''' <summary>
-    ''' No Meatadata Documentation available.
+    ''' No Metadata Documentation available.
     ''' </summary>
     <EdmScalarPropertyAttribute(IsNullable:=False), _
      DataMemberAttribute()> _
@@ -129,7 +129,7 @@ Public Class EmployeePayHistory
     Private _ModifiedDate As Date
 
     ''' <summary>
-    ''' No Meatadata Documentation available.
+    ''' No Metadata Documentation available.
     ''' </summary>
     <XmlIgnoreAttribute(), _
      SoapIgnoreAttribute(), _
@@ -147,7 +147,7 @@ Public Class EmployeePayHistory
     End Property
 
     ''' <summary>
-    ''' No Meatadata Documentation available.
+    ''' No Metadata Documentation available.
     ''' </summary>
     <BrowsableAttribute(False), _
      DataMemberAttribute()> _

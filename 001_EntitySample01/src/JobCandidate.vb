@@ -30,7 +30,7 @@ Public Class JobCandidate
     End Function
 
     ''' <summary>
-    ''' No Meatadata Documentation available.
+    ''' No Metadata Documentation available.
     ''' </summary>
     <EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False), _
      DataMemberAttribute()> _
@@ -49,7 +49,7 @@ Public Class JobCandidate
     Private _JobCandidateID As Integer
 
     ''' <summary>
-    ''' No Meatadata Documentation available.
+    ''' No Metadata Documentation available.
     ''' </summary>
     <EdmScalarPropertyAttribute(), _
      DataMemberAttribute()> _
@@ -68,7 +68,7 @@ Public Class JobCandidate
     Private _Resume As String
 
     ''' <summary>
-    ''' No Meatadata Documentation available.
+    ''' No Metadata Documentation available.
     ''' </summary>
     <EdmScalarPropertyAttribute(IsNullable:=False), _
      DataMemberAttribute()> _
@@ -85,7 +85,7 @@ Public Class JobCandidate
     Private _ModifiedDate As Date
 
     ''' <summary>
-    ''' No Meatadata Documentation available.
+    ''' No Metadata Documentation available.
     ''' </summary>
     <XmlIgnoreAttribute(), _
      SoapIgnoreAttribute(), _
@@ -103,7 +103,7 @@ Public Class JobCandidate
     End Property
 
     ''' <summary>
-    ''' No Meatadata Documentation available.
+    ''' No Metadata Documentation available.
     ''' </summary>
     <BrowsableAttribute(False), _
      DataMemberAttribute()> _

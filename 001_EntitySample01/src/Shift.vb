@@ -34,7 +34,7 @@ Public Class Shift
     End Function
 
     ''' <summary>
-    ''' No Meatadata Documentation available.
+    ''' No Metadata Documentation available.
     ''' </summary>
     <EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False), _
      DataMemberAttribute()> _
@@ -53,7 +53,7 @@ Public Class Shift
     Private _ShiftID As Byte
 
     ''' <summary>
-    ''' No Meatadata Documentation available.
+    ''' No Metadata Documentation available.
     ''' </summary>
     <EdmScalarPropertyAttribute(IsNullable:=False), _
      DataMemberAttribute()> _
@@ -72,7 +72,7 @@ Public Class Shift
     Private _Name As String
 
     ''' <summary>
-    ''' No Meatadata Documentation available.
+    ''' No Metadata Documentation available.
     ''' </summary>
     <EdmScalarPropertyAttribute(IsNullable:=False), _
      DataMemberAttribute()> _
@@ -90,7 +90,7 @@ Public Class Shift
     Private _StartTime As Date
 
     ''' <summary>
-    ''' No Meatadata Documentation available.
+    ''' No Metadata Documentation available.
     ''' </summary>
     <EdmScalarPropertyAttribute(IsNullable:=False), _
      DataMemberAttribute()> _
@@ -107,7 +107,7 @@ Public Class Shift
     Private _EndTime As Date
 
     ''' <summary>
-    ''' No Meatadata Documentation available.
+    ''' No Metadata Documentation available.
     ''' </summary>
     <EdmScalarPropertyAttribute(IsNullable:=False), _
      DataMemberAttribute()> _
@@ -124,7 +124,7 @@ Public Class Shift
     Private _ModifiedDate As Date
 
     ''' <summary>
-    ''' No Meatadata Documentation available.
+    ''' No Metadata Documentation available.
     ''' </summary>
     <XmlIgnoreAttribute(), _
      SoapIgnoreAttribute(), _
