@@ -5,7 +5,7 @@ using System;
 namespace NullableDemo
 {
     [StandardModule]
-    internal  sealed class NullableDemo
+    internal sealed class NullableDemo
     {
         [STAThread()]
         public static void Main()
@@ -15,7 +15,7 @@ namespace NullableDemo
             object locObj;
 
             locNullOfInt = null;
-            Console.WriteLine("Hat locNullOfInt einen Wert: " + Conversions.ToString(locNullOfInt.HasValue));
+            Console.WriteLine("Hat locNullOfInt einen Wert: " + locNullOfInt.HasValue.ToString());
 
             // Ok
             locObj = locNullOfInt;
