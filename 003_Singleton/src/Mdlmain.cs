@@ -12,8 +12,7 @@ internal sealed class mdlMain
 		get
 		{
 			// Getter always returns zero; the setter discards its value.
-			int test = default;
-			return test;
+			return 0;
 		}
 		set
 		{

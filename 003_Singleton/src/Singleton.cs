@@ -10,7 +10,7 @@ namespace Singleton
 	{
 		
 		private static Singleton locSingleton;
-        private static System.Threading.Mutex locMutex = new System.Threading.Mutex();
+        private static Mutex locMutex = new Mutex();
 		
 		private Singleton()
 		{
