@@ -5,26 +5,26 @@ Module zusammensetzenVonAbfragen
 
     Sub main()
 
-        Dim q = New AdventureWorksDataContext()
+        Dim db = New AdventureWorksDataContext()
 
-        Dim cust = From row In q.Customers
+        Dim cust = From row In db.Customers
                    Where row.LastName = "Geist"
 
-        Dim custAddr = From row In q.CustomerAddresses
+        Dim custAddr = From row In db.CustomerAddresses
                        Where (Aggregate c In cust Into Any(c.CustomerID = row.CustomerID))
 
-        Dim cust2 As IQueryable(Of Address) = From row In q.Addresses
+        Dim addresses As IQueryable(Of Address) = From row In db.Addresses
                     Where (Aggregate a In custAddr Into Any(a.AddressID = row.AddressID))
 
 
-        q.Log = Console.Out
+        db.Log = Console.Out
 
         ' Only this call runs anything: the three deferred queries are sent as one SQL statement.
-        Dim cust3 = cust2.ToList()
+        Dim addressList = addresses.ToList()
 
 
 
-        For Each row In cust3
+        For Each row In addressList
             Console.WriteLine("Herr Geist wohnt in {0}/{1}", row.City, row.CountryRegion)
         Next
 
