@@ -99,20 +99,20 @@ Module Module1
 
         ' TSource is inferred from the argument, which makes a typed list possible even for an
         ' anonymous type that cannot be named.
-        Dim einTyp As List(Of TSource) = New List(Of TSource)()
+        Dim eineListe As List(Of TSource) = New List(Of TSource)()
 
-        einTyp.Add(dasEineElement)
+        eineListe.Add(dasEineElement)
 
-        Return einTyp
+        Return eineListe
 
     End Function
 #End Region
 
     Sub ItemNumbererDemo()
 
-        Dim test As String() = {"eins", "zwei", "drei", "vier", "fünf", "sechs", "sieben", "acht", "neuen", "zehn"}
+        Dim zahlWorte As String() = {"eins", "zwei", "drei", "vier", "fünf", "sechs", "sieben", "acht", "neuen", "zehn"}
 
-        Dim zahlenFrisch = ItemNumberer(test, Function(element, count) New With {.ID = count, .Element = element})
+        Dim zahlenFrisch = ItemNumberer(zahlWorte, Function(element, count) New With {.ID = count, .Element = element})
 
         '...was?!
 
