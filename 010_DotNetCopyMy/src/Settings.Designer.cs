@@ -18,16 +18,11 @@ namespace DotNetCopy.My {
         public static MySettings Default {
             get {
                 if ((addedHandler == false)) {
-                    object addedHandlerLockObject2 = addedHandlerLockObject;
-                    global::System.Threading.Monitor.Enter(addedHandlerLockObject2);
-                    try {
+                    lock (addedHandlerLockObject) {
                         if ((addedHandler == false)) {
                             global::DotNetCopy.My.MyProject.Application.Shutdown += new global::Microsoft.VisualBasic.ApplicationServices.ShutdownEventHandler(MySettings.AutoSaveSettings);
                             addedHandler = true;
                         }
-                    }
-                    finally {
-                        global::System.Threading.Monitor.Exit(addedHandlerLockObject2);
                     }
                 }
                 return defaultInstance;
