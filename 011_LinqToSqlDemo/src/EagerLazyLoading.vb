@@ -5,7 +5,7 @@ Module EagerLazyLoading
     Sub main()
         Dim db As AdventureWorksDataContext
 
-        Dim useEagerLoading As Boolean = True
+        Dim useLazyLoading As Boolean = True
 
         db = New AdventureWorksDataContext
 
@@ -13,11 +13,11 @@ Module EagerLazyLoading
         ' Answering j in either case attaches the LoadOptions below, so products arrive with the
         ' vendors. Any other answer loads each vendor's ProductVendors and each Product on first
         ' access, one query each.
-        If Console.ReadLine.ToLower = "j" Then useEagerLoading = False
+        If Console.ReadLine.ToLower = "j" Then useLazyLoading = False
 
         db.Log = Console.Out
 
-        If Not useEagerLoading Then
+        If Not useLazyLoading Then
             Dim dla As New DataLoadOptions
             dla.LoadWith(Of Vendor)(Function(v) v.ProductVendors)
             dla.LoadWith(Of ProductVendor)(Function(p) p.Product)

@@ -8,7 +8,7 @@ Module KaskadierteAbfragen
         ' Auswahlkriterien 
         Dim myBezeichnung As String = "Hybrid Bicycle Center"
 
-        Dim myAdressen1 As List(Of Address)
+        Dim myAdressen As List(Of Address)
         ' All three queries use this one context, so they can be combined into a single SQL
         ' statement.
         Dim myContext As New AdventureWorksDataContext
@@ -30,9 +30,9 @@ Module KaskadierteAbfragen
         myContext.Log = Console.Out
         ' The query only runs here, and the nested Any calls become subqueries, so one round trip
         ' fetches the addresses.
-        myAdressen1 = myAdressenIQuery.ToList
+        myAdressen = myAdressenIQuery.ToList
         '' gelesene adresse überprüfen
-        For Each myAdresse As Address In myAdressen1
+        For Each myAdresse As Address In myAdressen
             ' A vendor with several addresses prints one line each, and no match prints nothing.
             Console.WriteLine("Adresse von {0}: {1} {2} {3}", myBezeichnung, myAdresse.AddressLine1, myAdresse.PostalCode, myAdresse.City)
         Next
